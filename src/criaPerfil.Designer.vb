@@ -22,7 +22,7 @@ Partial Class criaPerfil
         Me.btnCriaPerfil = New System.Windows.Forms.Button
         Me.lstPerfil = New System.Windows.Forms.ListBox
         Me.Label1 = New System.Windows.Forms.Label
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.btnFechar = New System.Windows.Forms.Button
         Me.lnkPerfilUsuario = New System.Windows.Forms.LinkLabel
         Me.SuspendLayout()
         '
@@ -58,14 +58,14 @@ Partial Class criaPerfil
         Me.Label1.TabIndex = 4
         Me.Label1.Text = "Selecione o Perfil a ser criado"
         '
-        'Button1
+        'btnFechar
         '
-        Me.Button1.Location = New System.Drawing.Point(144, 161)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 23)
-        Me.Button1.TabIndex = 5
-        Me.Button1.Text = "Fechar"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnFechar.Location = New System.Drawing.Point(144, 161)
+        Me.btnFechar.Name = "btnFechar"
+        Me.btnFechar.Size = New System.Drawing.Size(75, 23)
+        Me.btnFechar.TabIndex = 5
+        Me.btnFechar.Text = "Fechar"
+        Me.btnFechar.UseVisualStyleBackColor = True
         '
         'lnkPerfilUsuario
         '
@@ -83,7 +83,7 @@ Partial Class criaPerfil
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(254, 196)
         Me.Controls.Add(Me.lnkPerfilUsuario)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnFechar)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lstPerfil)
         Me.Controls.Add(Me.btnCriaPerfil)
@@ -97,6 +97,6 @@ Partial Class criaPerfil
     Friend WithEvents btnCriaPerfil As System.Windows.Forms.Button
     Friend WithEvents lstPerfil As System.Windows.Forms.ListBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnFechar As System.Windows.Forms.Button
     Friend WithEvents lnkPerfilUsuario As System.Windows.Forms.LinkLabel
 End Class

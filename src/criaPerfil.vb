@@ -1,9 +1,9 @@
 Imports System.Web.Security
 Public Class criaPerfil
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCriaPerfil.Click
+    Private Sub btnCriaPerfil_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCriaPerfil.Click
 
-        If lstPerfil.SelectedIndex <> (-1) Then
+        If lstPerfil.SelectedIndex <> -1 Then
 
             Try
                 Roles.CreateRole(lstPerfil.SelectedItem)
@@ -15,7 +15,7 @@ Public Class criaPerfil
         End If
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnFechar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFechar.Click
         Me.Close()
     End Sub
 

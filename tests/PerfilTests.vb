@@ -13,7 +13,7 @@ Public Class PerfilTests
                   dialogo.btnCriaPerfil.PerformClick()
               End Sub,
               Sub() Assert.Equal("O perfil 'Administrador' já existe.", Mensagem()),
-              Sub() Aberto(Of criaPerfil)().Button1.PerformClick(),
+              Sub() Aberto(Of criaPerfil)().btnFechar.PerformClick(),
               Sub() Assert.Empty(Application.OpenForms.OfType(Of criaPerfil)()))
     End Sub
 
