@@ -20,11 +20,11 @@ Partial Class incluiUsuarioPerfil
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.lstPerfis = New System.Windows.Forms.ListBox
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.btnIncluir = New System.Windows.Forms.Button
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
         Me.txtUsuarioAtivo = New System.Windows.Forms.TextBox
-        Me.txtOK = New System.Windows.Forms.Button
+        Me.btnOK = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
         'lstPerfis
@@ -35,14 +35,14 @@ Partial Class incluiUsuarioPerfil
         Me.lstPerfis.Size = New System.Drawing.Size(188, 69)
         Me.lstPerfis.TabIndex = 0
         '
-        'Button1
+        'btnIncluir
         '
-        Me.Button1.Location = New System.Drawing.Point(24, 157)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(132, 23)
-        Me.Button1.TabIndex = 1
-        Me.Button1.Text = "Incluir usuário no perfil"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnIncluir.Location = New System.Drawing.Point(24, 157)
+        Me.btnIncluir.Name = "btnIncluir"
+        Me.btnIncluir.Size = New System.Drawing.Size(132, 23)
+        Me.btnIncluir.TabIndex = 1
+        Me.btnIncluir.Text = "Incluir usuário no perfil"
+        Me.btnIncluir.UseVisualStyleBackColor = True
         '
         'Label1
         '
@@ -69,25 +69,25 @@ Partial Class incluiUsuarioPerfil
         Me.txtUsuarioAtivo.Size = New System.Drawing.Size(188, 20)
         Me.txtUsuarioAtivo.TabIndex = 5
         '
-        'txtOK
+        'btnOK
         '
-        Me.txtOK.Location = New System.Drawing.Point(163, 158)
-        Me.txtOK.Name = "txtOK"
-        Me.txtOK.Size = New System.Drawing.Size(49, 23)
-        Me.txtOK.TabIndex = 6
-        Me.txtOK.Text = "OK"
-        Me.txtOK.UseVisualStyleBackColor = True
+        Me.btnOK.Location = New System.Drawing.Point(163, 158)
+        Me.btnOK.Name = "btnOK"
+        Me.btnOK.Size = New System.Drawing.Size(49, 23)
+        Me.btnOK.TabIndex = 6
+        Me.btnOK.Text = "OK"
+        Me.btnOK.UseVisualStyleBackColor = True
         '
         'incluiUsuarioPerfil
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(236, 197)
-        Me.Controls.Add(Me.txtOK)
+        Me.Controls.Add(Me.btnOK)
         Me.Controls.Add(Me.txtUsuarioAtivo)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnIncluir)
         Me.Controls.Add(Me.lstPerfis)
         Me.Name = "incluiUsuarioPerfil"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
@@ -97,9 +97,9 @@ Partial Class incluiUsuarioPerfil
 
     End Sub
     Friend WithEvents lstPerfis As System.Windows.Forms.ListBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnIncluir As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents txtUsuarioAtivo As System.Windows.Forms.TextBox
-    Friend WithEvents txtOK As System.Windows.Forms.Button
+    Friend WithEvents btnOK As System.Windows.Forms.Button
 End Class

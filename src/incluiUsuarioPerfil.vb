@@ -2,7 +2,7 @@ Imports System.Web.Security
 Public Class incluiUsuarioPerfil
 
     Private Sub incluiUsuarioPerfil_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim listaPerfis As Array = Nothing
+        Dim listaPerfis As Array
 
         txtUsuarioAtivo.Text = Login.txtUsuario.Text
         listaPerfis = Roles.GetAllRoles
@@ -15,7 +15,7 @@ Public Class incluiUsuarioPerfil
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnIncluir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIncluir.Click
         If lstPerfis.SelectedIndex <> -1 And txtUsuarioAtivo.Text <> String.Empty Then
             Try
                 Roles.AddUserToRole(txtUsuarioAtivo.Text, lstPerfis.SelectedItem)
@@ -30,7 +30,7 @@ Public Class incluiUsuarioPerfil
 
     End Sub
 
-    Private Sub txtOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOK.Click
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Me.Close()
     End Sub
 End Class

@@ -37,18 +37,18 @@ Public Class PerfilTests
                   Dim dialogo As incluiUsuarioPerfil = Aberto(Of incluiUsuarioPerfil)()
                   Assert.Equal("caio", dialogo.txtUsuarioAtivo.Text)
                   Assert.Contains("Operador", dialogo.lstPerfis.Items.Cast(Of String)())
-                  dialogo.Button1.PerformClick()
+                  dialogo.btnIncluir.PerformClick()
               End Sub,
               Sub() Assert.Equal("Selecione o usuário e o perfil.!", Mensagem()),
               Sub()
                   Dim dialogo As incluiUsuarioPerfil = Aberto(Of incluiUsuarioPerfil)()
                   dialogo.lstPerfis.SelectedItem = "Operador"
-                  dialogo.Button1.PerformClick()
+                  dialogo.btnIncluir.PerformClick()
               End Sub,
               Sub() Assert.Equal("Usuario incluido no perfil com sucesso.", Mensagem()),
-              Sub() Aberto(Of incluiUsuarioPerfil)().Button1.PerformClick(),
+              Sub() Aberto(Of incluiUsuarioPerfil)().btnIncluir.PerformClick(),
               Sub() Assert.Equal("O usuário 'caio' já está no perfil 'Operador'.", Mensagem()),
-              Sub() Aberto(Of incluiUsuarioPerfil)().txtOK.PerformClick(),
+              Sub() Aberto(Of incluiUsuarioPerfil)().btnOK.PerformClick(),
               Sub() Assert.Empty(Application.OpenForms.OfType(Of incluiUsuarioPerfil)()))
     End Sub
 End Class
