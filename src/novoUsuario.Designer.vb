@@ -23,10 +23,10 @@ Partial Class novoUsuario
         Me.OK = New System.Windows.Forms.Button
         Me.txtEmail = New System.Windows.Forms.TextBox
         Me.txtUsuario = New System.Windows.Forms.TextBox
-        Me.PasswordLabel = New System.Windows.Forms.Label
+        Me.EmailLabel = New System.Windows.Forms.Label
         Me.UsernameLabel = New System.Windows.Forms.Label
         Me.txtSenha = New System.Windows.Forms.TextBox
-        Me.Label1 = New System.Windows.Forms.Label
+        Me.PasswordLabel = New System.Windows.Forms.Label
         Me.txtQuestao = New System.Windows.Forms.TextBox
         Me.Label2 = New System.Windows.Forms.Label
         Me.txtResposta = New System.Windows.Forms.TextBox
@@ -65,14 +65,14 @@ Partial Class novoUsuario
         Me.txtUsuario.Size = New System.Drawing.Size(220, 20)
         Me.txtUsuario.TabIndex = 0
         '
-        'PasswordLabel
+        'EmailLabel
         '
-        Me.PasswordLabel.Location = New System.Drawing.Point(34, 97)
-        Me.PasswordLabel.Name = "PasswordLabel"
-        Me.PasswordLabel.Size = New System.Drawing.Size(220, 23)
-        Me.PasswordLabel.TabIndex = 9
-        Me.PasswordLabel.Text = "&Email"
-        Me.PasswordLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.EmailLabel.Location = New System.Drawing.Point(34, 97)
+        Me.EmailLabel.Name = "EmailLabel"
+        Me.EmailLabel.Size = New System.Drawing.Size(220, 23)
+        Me.EmailLabel.TabIndex = 9
+        Me.EmailLabel.Text = "&Email"
+        Me.EmailLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'UsernameLabel
         '
@@ -91,14 +91,14 @@ Partial Class novoUsuario
         Me.txtSenha.Size = New System.Drawing.Size(220, 20)
         Me.txtSenha.TabIndex = 1
         '
-        'Label1
+        'PasswordLabel
         '
-        Me.Label1.Location = New System.Drawing.Point(34, 49)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(220, 23)
-        Me.Label1.TabIndex = 13
-        Me.Label1.Text = "&Senha"
-        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.PasswordLabel.Location = New System.Drawing.Point(34, 49)
+        Me.PasswordLabel.Name = "PasswordLabel"
+        Me.PasswordLabel.Size = New System.Drawing.Size(220, 23)
+        Me.PasswordLabel.TabIndex = 13
+        Me.PasswordLabel.Text = "&Senha"
+        Me.PasswordLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'txtQuestao
         '
@@ -153,12 +153,12 @@ Partial Class novoUsuario
         Me.Controls.Add(Me.txtQuestao)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.txtSenha)
-        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.PasswordLabel)
         Me.Controls.Add(Me.Cancela)
         Me.Controls.Add(Me.OK)
         Me.Controls.Add(Me.txtEmail)
         Me.Controls.Add(Me.txtUsuario)
-        Me.Controls.Add(Me.PasswordLabel)
+        Me.Controls.Add(Me.EmailLabel)
         Me.Controls.Add(Me.UsernameLabel)
         Me.Name = "novoUsuario"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -171,10 +171,10 @@ Partial Class novoUsuario
     Friend WithEvents OK As System.Windows.Forms.Button
     Friend WithEvents txtEmail As System.Windows.Forms.TextBox
     Friend WithEvents txtUsuario As System.Windows.Forms.TextBox
-    Friend WithEvents PasswordLabel As System.Windows.Forms.Label
+    Friend WithEvents EmailLabel As System.Windows.Forms.Label
     Friend WithEvents UsernameLabel As System.Windows.Forms.Label
     Friend WithEvents txtSenha As System.Windows.Forms.TextBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents PasswordLabel As System.Windows.Forms.Label
     Friend WithEvents txtQuestao As System.Windows.Forms.TextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents txtResposta As System.Windows.Forms.TextBox
